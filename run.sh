@@ -3,7 +3,7 @@
 # behind nginx, both on 127.0.0.1, until stopped. "./run.sh test" starts them, runs the tests and stops them.
 set -e
 cd "$(dirname "$0")"
-export PORT=${PORT:-8080} FASTCGI_PORT=${FASTCGI_PORT:-9000} MONO_IOMAP=all
+export PORT=${PORT:-8080} FASTCGI_PORT=${FASTCGI_PORT:-9000}
 dotnet build src/App.vbproj
 dotnet build stubs/Stubs.vbproj
 run=$(mktemp -d)
@@ -23,7 +23,7 @@ http {
     }
 }
 CONF
-fastcgi-mono-server4 --applications=/:"$PWD/src" --socket=tcp:127.0.0.1:$FASTCGI_PORT --printlog & fastcgi=$!
+fastcgi-mono-server4 --applications=/:"$PWD/src" --socket=tcp:127.0.0.1:$FASTCGI_PORT & fastcgi=$!
 nginx -c "$run/nginx.conf" & web=$!
 trap 'kill $web $fastcgi; wait; rm -rf "$run"' EXIT
 if [ "$1" = test ]; then
