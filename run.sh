@@ -27,7 +27,7 @@ fastcgi-mono-server4 --applications=/:"$PWD/src" --socket=tcp:127.0.0.1:$FASTCGI
 nginx -c "$run/nginx.conf" & web=$!
 trap 'kill $web $fastcgi; wait; rm -rf "$run"' EXIT
 if [ "$1" = test ]; then
-    until curl -s -o /dev/null "http://127.0.0.1:$PORT/NomineeDetails.aspx"; do sleep 1; done
+    for try in $(seq 60); do curl -s -o /dev/null "http://127.0.0.1:$PORT/NomineeDetails.aspx" && break; sleep 1; done
     dotnet test tests/Tests.vbproj
 else
     wait
