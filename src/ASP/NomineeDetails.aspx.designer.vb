@@ -103,7 +103,7 @@ Namespace ASP
 
         <DebuggerNonUserCode()>
         Private Sub __BuildControl__control7(ByVal __ctrl As TableItemStyle)
-            __ctrl.CssClass = ".selnora-th"
+            __ctrl.CssClass = "selnora-th"
             __ctrl.HorizontalAlign = HorizontalAlign.Left
         End Sub
 
@@ -124,7 +124,7 @@ Namespace ASP
 
         <DebuggerNonUserCode()>
         Private Sub __BuildControl__control10(ByVal __ctrl As TableItemStyle)
-            __ctrl.CssClass = ".selnora-th"
+            __ctrl.CssClass = "selnora-th"
             __ctrl.HorizontalAlign = HorizontalAlign.Left
         End Sub
 
@@ -145,7 +145,7 @@ Namespace ASP
 
         <DebuggerNonUserCode()>
         Private Sub __BuildControl__control13(ByVal __ctrl As TableItemStyle)
-            __ctrl.CssClass = ".selnora-th"
+            __ctrl.CssClass = "selnora-th"
             __ctrl.HorizontalAlign = HorizontalAlign.Left
         End Sub
 
@@ -166,7 +166,7 @@ Namespace ASP
 
         <DebuggerNonUserCode()>
         Private Sub __BuildControl__control16(ByVal __ctrl As TableItemStyle)
-            __ctrl.CssClass = ".selnora-th"
+            __ctrl.CssClass = "selnora-th"
             __ctrl.HorizontalAlign = HorizontalAlign.Left
         End Sub
 
