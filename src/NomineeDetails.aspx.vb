@@ -17,7 +17,7 @@ Public Class NomineeDetails
             ' This runs on postbacks too, so the grid is rebound from the session on every
             ' request.
             If (Not (Session("Nominee")) Is Nothing) Then
-                Dim _objDataTable As New DataTable
+                Dim _objDataTable As DataTable
                 _objDataTable = CType(Session("Nominee"), DataTable)
                 ' An empty table leaves the grid unbound and shows the notice label instead.
                 If _objDataTable.Rows.Count > 0 Then
